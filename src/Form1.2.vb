@@ -23,25 +23,25 @@ Partial Public Class Form1
             .SelectedIndex = 0 '初期値を設定します
         End With
         '☆☆☆☆☆☆☆☆☆☆☆☆☆☆    7seg 表示  ☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆
-        PB03.Image = Image.FromFile(Application.StartupPath & "\images\10n.gif")
-        PB02.Image = Image.FromFile(Application.StartupPath & "\images\10n.gif")
-        PB01.Image = Image.FromFile(Application.StartupPath & "\images\100.gif")
-        PB00.Image = Image.FromFile(Application.StartupPath & "\images\t.gif")
+        PB03.Image = Image.FromFile(Application.StartupPath & "/images/10n.gif")
+        PB02.Image = Image.FromFile(Application.StartupPath & "/images/10n.gif")
+        PB01.Image = Image.FromFile(Application.StartupPath & "/images/100.gif")
+        PB00.Image = Image.FromFile(Application.StartupPath & "/images/t.gif")
         '☆☆☆☆☆☆☆☆☆☆☆☆☆ 7seg 表示 END        ☆☆☆☆☆☆☆☆☆☆☆☆☆☆
         '☆☆☆☆☆☆☆☆☆☆☆☆☆☆ 正逆転表示      ☆☆☆☆☆☆☆☆☆☆☆☆☆
-        PB_F.Image = Image.FromFile(Application.StartupPath & "\images\F_ON.gif")
-        PB_R.Image = Image.FromFile(Application.StartupPath & "\images\R_OFF.gif")
+        PB_F.Image = Image.FromFile(Application.StartupPath & "/images/F_ON.gif")
+        PB_R.Image = Image.FromFile(Application.StartupPath & "/images/R_OFF.gif")
         '☆☆☆☆☆☆☆☆☆☆☆☆☆☆ 正逆転表示      ☆☆☆☆☆☆☆☆☆☆☆☆☆
-        Bt_PP.Image = Image.FromFile(Application.StartupPath & "\images\p.gif")
-        BT_PS.Image = Image.FromFile(Application.StartupPath & "\images\s.gif")
+        Bt_PP.Image = Image.FromFile(Application.StartupPath & "/images/p.gif")
+        BT_PS.Image = Image.FromFile(Application.StartupPath & "/images/s.gif")
         '☆☆☆☆☆☆☆☆                  ボタンの処理         ☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆
         Bt_PowUP.BackColor = Color.FromArgb(250, 250, 250)
         Bt_PowDOWN.BackColor = Color.FromArgb(250, 250, 250)
         '☆☆☆☆☆☆☆☆☆                   初期化 
         Lb_com1.Text = 0 : Lb_com2.Text = 0 : Lb_com3.Text = 0
         '☆☆☆☆☆☆☆☆☆☆☆☆                   COM 設定　　         ☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆☆
-        Bt_COM.Image = Image.FromFile(Application.StartupPath & "\images\Pow_off.gif")
-        Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "\images\Pow_off.gif")
+        Bt_COM.Image = Image.FromFile(Application.StartupPath & "/images/Pow_off.gif")
+        Bt_AutoStart.Image = Image.FromFile(Application.StartupPath & "/images/Pow_off.gif")
         '☆☆☆☆☆☆☆☆☆  Pow選択　　
         TBar1.Enabled = True
 
@@ -151,9 +151,9 @@ Partial Public Class Form1
         ' 0 shows forward and 1 shows reverse; any other value leaves both images as they were.
         ' The images are loaded from disk on every tick.
         If (bit4_5.Text) = 0 Then
-            PB_F.Image = Image.FromFile(Application.StartupPath & "\images\F_ON.gif") : PB_R.Image = Image.FromFile(Application.StartupPath & "\images\R_OFF.gif")
+            PB_F.Image = Image.FromFile(Application.StartupPath & "/images/F_ON.gif") : PB_R.Image = Image.FromFile(Application.StartupPath & "/images/R_OFF.gif")
         ElseIf (bit4_5.Text) = 1 Then
-            PB_F.Image = Image.FromFile(Application.StartupPath & "\images\F_OFF.gif") : PB_R.Image = Image.FromFile(Application.StartupPath & "\images\R_ON.gif")
+            PB_F.Image = Image.FromFile(Application.StartupPath & "/images/F_OFF.gif") : PB_R.Image = Image.FromFile(Application.StartupPath & "/images/R_ON.gif")
         End If
     End Sub
 

@@ -30,17 +30,17 @@ Partial Public Class Form1
         Dim s2 As Integer
         Dim s3 As Integer
 
-        Dim img0 As String = "\images\" & "100" & ".gif"
-        Dim img1 As String = "\images\" & "101" & ".gif"
-        Dim img2 As String = "\images\" & "102" & ".gif"
-        Dim img3 As String = "\images\" & "103" & ".gif"
-        Dim img4 As String = "\images\" & "104" & ".gif"
-        Dim img5 As String = "\images\" & "105" & ".gif"
-        Dim img6 As String = "\images\" & "106" & ".gif"
-        Dim img7 As String = "\images\" & "107" & ".gif"
-        Dim img8 As String = "\images\" & "108" & ".gif"
-        Dim img9 As String = "\images\" & "109" & ".gif"
-        Dim imgn As String = "\images\" & "10n" & ".gif"
+        Dim img0 As String = "/images/" & "100" & ".gif"
+        Dim img1 As String = "/images/" & "101" & ".gif"
+        Dim img2 As String = "/images/" & "102" & ".gif"
+        Dim img3 As String = "/images/" & "103" & ".gif"
+        Dim img4 As String = "/images/" & "104" & ".gif"
+        Dim img5 As String = "/images/" & "105" & ".gif"
+        Dim img6 As String = "/images/" & "106" & ".gif"
+        Dim img7 As String = "/images/" & "107" & ".gif"
+        Dim img8 As String = "/images/" & "108" & ".gif"
+        Dim img9 As String = "/images/" & "109" & ".gif"
+        Dim imgn As String = "/images/" & "10n" & ".gif"
 
         a = Lb_PowA.Text
         ' The value is padded to three digits: s1 is ones, s2 tens and s3 hundreds. Digit d uses
@@ -189,13 +189,13 @@ Partial Public Class Form1
                 SerialPort1.Open()           '通信開設
 
                 '■シリアルポートイメージ&通信ステイタスの変更
-                Bt_COM.Image = Image.FromFile(Application.StartupPath & "\images\Pow_on.gif")    'イメージ変更→電源オン
+                Bt_COM.Image = Image.FromFile(Application.StartupPath & "/images/Pow_on.gif")    'イメージ変更→電源オン
                 Tx_Com1.Text = Lb_com3.Text & " で通信中"            '接続先の変更
                 '|||||||||||||||||||||||||||||||||||||||||||||||||||||||||
                 Lb_PowA.Text = 0
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "エラー")
-                Bt_COM.Image = Image.FromFile(Application.StartupPath & "\images\Pow_off.gif")   'イメージ変更→電源オフ
+                Bt_COM.Image = Image.FromFile(Application.StartupPath & "/images/Pow_off.gif")   'イメージ変更→電源オフ
 
             End Try
         ElseIf SerialPort1.IsOpen = True Then         '通信可能時
@@ -357,7 +357,7 @@ Partial Public Class Form1
         ' repeats on every tick until F_Tx1 is set back to 1.
         If F_Tx1.Text = 0 Then
             '■シリアルポートイメージ&通信ステイタスの変更
-            Bt_COM.Image = Image.FromFile(Application.StartupPath & "\images\Pow_off.gif")    'イメージ変更→電源オフ
+            Bt_COM.Image = Image.FromFile(Application.StartupPath & "/images/Pow_off.gif")    'イメージ変更→電源オフ
             Try
                 SerialPort1.Close()                 '通信停止
                 Tx_Com1.Text = ""                  '通信ボート番号非表示

@@ -259,7 +259,7 @@ Partial Public Class Form1
                 ' A failed playback stops the whole run and zeroes power.
                 Lb_PowA.Text = 0
                 AutoStartF.Text = 0
-                Bt_AutoStart.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images" & "\Pow_off.gif")
+                Bt_AutoStart.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images" & "/Pow_off.gif")
                 MsgBox("MP3ファイルが取込みできませんでした", , "エラー")
             End Try
         ElseIf PG_ccm = ";" Then
@@ -283,7 +283,7 @@ Partial Public Class Form1
         Else
             If s5 = s3 Then
                 AutoStartF.Text = 0
-                Bt_AutoStart.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images" & "\Pow_off.gif")
+                Bt_AutoStart.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images" & "/Pow_off.gif")
             End If
         End If
     End Sub
@@ -304,11 +304,11 @@ Partial Public Class Form1
             Au_PGNo1.Text = 0
             AutoStartF.Text = 1
             Au_C1.Text = 0          ' 経過時間計算
-            Bt_AutoStart.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images" & "\Pow_on.gif")
+            Bt_AutoStart.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images" & "/Pow_on.gif")
         ElseIf AutoStartF.Text = 1 Then
             Lb_PowA.Text = 0          ' powa
             AutoStartF.Text = 0
-            Bt_AutoStart.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images" & "\Pow_off.gif")
+            Bt_AutoStart.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images" & "/Pow_off.gif")
         End If
     End Sub
 
@@ -366,8 +366,5 @@ Partial Public Class Form1
             Me.TopMost = False
         End If
     End Sub
-
-    Public Delegate Sub MyDelegate(ByVal intData As Integer)
-    Public Delegate Sub MyDelegate2()
 
 End Class
