@@ -895,6 +895,7 @@ Partial Class Form1
         'Program_List
         '
         Me.Program_List.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Program_List.DisplayMember = "Name"
         Me.Program_List.FormattingEnabled = True
         Me.Program_List.Location = New System.Drawing.Point(10, 15)
         Me.Program_List.Name = "Program_List"
