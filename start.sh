@@ -3,6 +3,7 @@
 # on Xvfb when there is no display.
 set -euo pipefail
 cd "$(dirname "$0")"
+bash stubs/build
 dotnet build src/WindowsApplication1.vbproj
 cd src/bin/Debug/net48
 export MONO_IOMAP=all

@@ -15,12 +15,15 @@ Module Harness
     Private Function mono_runtime_set_main_args(argc As Integer, argv As String()) As Integer
     End Function
 
-    Function ShowForm() As Form1
+    Function ShowForm(ParamArray mp3Files As String()) As Form1
         mono_runtime_set_main_args(1, {Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsApplication1.exe")})
         Dim folder As String = Path.Combine(Path.GetTempPath(), "wa1-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(folder, "MP3"))
         Directory.CreateDirectory(Path.Combine(folder, "program"))
         Environment.CurrentDirectory = folder
+        For Each name As String In mp3Files
+            File.WriteAllText(Path.Combine("MP3", name), "")
+        Next
         Dim form As New Form1()
         ' The tests tick the timers themselves.
         form.Pow_T1.Enabled = False : form.Tx_T1.Enabled = False : form.Com_T1.Enabled = False
