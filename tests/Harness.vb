@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Forms, timers and the current folder are shared, so the tests run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 

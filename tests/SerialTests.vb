@@ -1,6 +1,3 @@
-Imports System.IO.Ports
-Imports System.Reflection
-
 ''' <summary>
 ''' The serial link to the board stand-in that tests/run starts at /dev/ttyUSB0; it prints each
 ''' frame to the file in BOARD_LOG and answers each with the frame's pulses.
