@@ -149,12 +149,14 @@ Partial Public Class Form1
         Lb_PowB.Text = TBar1.Value.ToString
         Tx_Hz01.Text = Lb_PowB.Text
         ' 0 shows forward and 1 shows reverse; any other value leaves both images as they were.
-        ' The images are loaded from disk on every tick.
+        ' The images are loaded from disk on every tick, and the ones they replace are disposed.
+        Dim oldF As Image = PB_F.Image, oldR As Image = PB_R.Image
         If (bit4_5.Text) = 0 Then
             PB_F.Image = Image.FromFile(Application.StartupPath & "/images/F_ON.gif") : PB_R.Image = Image.FromFile(Application.StartupPath & "/images/R_OFF.gif")
         ElseIf (bit4_5.Text) = 1 Then
             PB_F.Image = Image.FromFile(Application.StartupPath & "/images/F_OFF.gif") : PB_R.Image = Image.FromFile(Application.StartupPath & "/images/R_ON.gif")
         End If
+        If oldF IsNot Nothing AndAlso oldF IsNot PB_F.Image Then oldF.Dispose() : oldR.Dispose()
     End Sub
 
     ''' <summary>

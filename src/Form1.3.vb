@@ -49,7 +49,8 @@ Partial Public Class Form1
         s1 = a.Substring(2, 1)
         s2 = a.Substring(1, 1)
         s3 = a.Substring(0, 1)
-
+        ' The images that the new digits replace are disposed at the end.
+        Dim old1 As Image = PB01.Image, old2 As Image = PB02.Image, old3 As Image = PB03.Image
 
         If s1 = 0 Then
             PB01.Image = Image.FromFile(Application.StartupPath & img0)
@@ -124,6 +125,7 @@ Partial Public Class Form1
         ElseIf s3 = 9 Then
             PB03.Image = Image.FromFile(Application.StartupPath & img9)
         End If
+        If old1 IsNot Nothing AndAlso old1 IsNot PB01.Image Then old1.Dispose() : old2.Dispose() : old3.Dispose()
     End Sub
 
     Private Sub SerialPort1_DataReceived(sender As Object, e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
@@ -137,13 +139,13 @@ Partial Public Class Form1
             SerialPort1.Read(message, 0, datalength) '読み込み
             For i = 0 To message.Length - 1
                 ' This handler runs on a serial-port thread, so each byte is passed to the UI
-                ' thread with Invoke before AddTextHex2 touches the labels. Invoke waits for each
-                ' call, which keeps the bytes in order.
-                Invoke(ivalue, message(i))   '- Invokeメソッドを使用して、バイト数だけAddTextHex2を呼ぶ。
+                ' thread with BeginInvoke before AddTextHex2 touches the labels. The calls run in
+                ' order, and none waits for the UI thread, which waits for this handler in Close.
+                BeginInvoke(ivalue, message(i))   '- Invokeメソッドを使用して、バイト数だけAddTextHex2を呼ぶ。
             Next
         Catch ex As Exception
             Dim a As New MyDelegate2(AddressOf TXeroor)
-            Me.Invoke(a)
+            Me.BeginInvoke(a)
         End Try
 
     End Sub
@@ -354,10 +356,11 @@ Partial Public Class Form1
         Dim tpc As Integer
 
         ' The port is closed here, not in Bt_COM_Click, which only sets F_Tx1 to 0. This branch
-        ' repeats on every tick until F_Tx1 is set back to 1.
+        ' repeats on every tick until F_Tx1 is set back to 1; the image changes only on the tick
+        ' that closes the port.
         If F_Tx1.Text = 0 Then
             '■シリアルポートイメージ&通信ステイタスの変更
-            Bt_COM.Image = Image.FromFile(Application.StartupPath & "/images/Pow_off.gif")    'イメージ変更→電源オフ
+            If SerialPort1.IsOpen Then Bt_COM.Image = Image.FromFile(Application.StartupPath & "/images/Pow_off.gif")    'イメージ変更→電源オフ
             Try
                 SerialPort1.Close()                 '通信停止
                 Tx_Com1.Text = ""                  '通信ボート番号非表示

@@ -3,6 +3,8 @@ Partial Public Class Form1
 
     Private Sub ファイル内データ表示()
         ' 転送ファイルの内容をテキストボックスに取込表示する
+        Dim tfp As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
+        Dim tfp2 As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
         Try
             Dim s3, s4 As String
             s3 = Program_Name.Text
@@ -13,7 +15,7 @@ Partial Public Class Form1
             '--------------------------------------------------
             '▼転送中のファイルを読込む処理(行数・列数を確定)
             '--------------------------------------------------
-            Dim tfp As New Microsoft.VisualBasic.FileIO.TextFieldParser(s4, System.Text.Encoding.GetEncoding("Shift_JIS"))
+            tfp = New Microsoft.VisualBasic.FileIO.TextFieldParser(s4, System.Text.Encoding.GetEncoding("Shift_JIS"))
 
             ' The file is parsed twice: the first pass only sizes DSP1, and the second fills it.
             tfp.SetDelimiters(",")
@@ -45,13 +47,13 @@ Partial Public Class Form1
             cnt2 -= 1
             ' Only the last row's field count sizes the columns, so every row needs at least that
             ' many fields. A shorter row throws below and ends up in the outer handler's
-            ' comma-error message.
+            ' comma-error message, which closes the file.
             ReDim DSP1(cnt1, cnt2)
 
             '--------------------------------------------------
             'ファイル内容をテキストボックスに取込
             '--------------------------------------------------
-            Dim tfp2 As New Microsoft.VisualBasic.FileIO.TextFieldParser(s4, System.Text.Encoding.GetEncoding("Shift_JIS"))
+            tfp2 = New Microsoft.VisualBasic.FileIO.TextFieldParser(s4, System.Text.Encoding.GetEncoding("Shift_JIS"))
             Dim cnt3 As Integer = 0
             tfp2.SetDelimiters(",")
             Dim currentRow2 As String()
@@ -94,7 +96,7 @@ Partial Public Class Form1
                     Dim a7 As String = ""
                     If DSP1(i, 0) = "pw" Then
                         ' パワー指示
-                        If DSP1(i, 1) <= 100 Then
+                        If DSP1(i, 1) >= 0 And DSP1(i, 1) <= 100 And DSP1(i, 1) = Int(DSP1(i, 1)) Then
                         Else
                             s5 = "※記述エラー"
                             Au_ok.Text = 1
@@ -103,6 +105,11 @@ Partial Public Class Form1
                     ElseIf DSP1(i, 0) = "t" Then
                         ' 時間指示
                         a6 = "時間"
+                        If DSP1(i, 1) >= 0 And DSP1(i, 1) = Int(DSP1(i, 1)) Then
+                        Else
+                            s5 = "※記述エラー"
+                            Au_ok.Text = 1
+                        End If
                     ElseIf DSP1(i, 0) = "d" Then
                         ' 前進後退
                         a6 = "前進/後退"
@@ -159,6 +166,8 @@ Partial Public Class Form1
 
         Catch ex As Exception
             '例外が発生したときの処理
+            If tfp IsNot Nothing Then tfp.Close()
+            If tfp2 IsNot Nothing Then tfp2.Close()
             MsgBox("記述エラーにより読込不可(分割(ｶﾝﾏ)不良)", , "エラー")
         End Try
     End Sub

@@ -24,15 +24,15 @@ Public Class ProgramTests
     <Fact>
     Sub EachFaultyLineIsMarkedAndTheProgramIsNG()
         Using form As Form1 = ShowForm()
-            File.WriteAllLines("program/bad.csv", {"pw,101", "d,2", "ps,-1", "go,1", "pw,fast", "pw,100"})
+            File.WriteAllLines("program/bad.csv", {"pw,101", "d,2", "ps,-1", "go,1", "pw,fast", "pw,-5", "pw,20.5", "t,-1", "t,1.5", "t,soon", "pw,100"})
             Click(form.Bt_Re1)
             form.Program_List.SelectedIndex = 0
             Click(form.Bt_Au_kousin)
             Dim lines As String() = form.Tx_Program.Lines
-            For i As Integer = 1 To 5
+            For i As Integer = 1 To 10
                 Assert.Contains("※記述エラー", lines(i))
             Next
-            Assert.DoesNotContain("※記述エラー", lines(6))
+            Assert.DoesNotContain("※記述エラー", lines(11))
             Assert.Equal("プログラムNG", form.Tx_PGok.Text)
             Assert.Equal(Color.Red, form.Tx_PGok.ForeColor)
         End Using

@@ -58,6 +58,11 @@ Public Class SerialTests
             Assert.Equal("", form.Tx_Com1.Text)
             Assert.Equal("0", form.Tx_Hz02.Text)
             Assert.Empty(NewFrames(0))
+            ' Later ticks load no new image.
+            Dim powerOff As Image = form.Bt_COM.Image
+            Tick(form.Tx_T1)
+            Assert.Same(powerOff, form.Bt_COM.Image)
+            Assert.Equal("Pow_off", Shown(powerOff))
         End Using
     End Sub
 
@@ -77,10 +82,9 @@ Public Class SerialTests
             Dim args As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {SerialData.Chars}, Nothing)
             Dim onDataReceived As MethodInfo = GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(SerialDataReceivedEventArgs)}, Nothing)
             Dim raised As Task = Task.Run(Sub() onDataReceived.Invoke(form.SerialPort1, {args}))
-            While Not raised.IsCompleted
-                Application.DoEvents()
-            End While
-            raised.Wait()
+            ' The handler returns while the form's thread is busy, as it is when it closes the port.
+            Assert.True(raised.Wait(5000))
+            Application.DoEvents()
             Assert.Equal("123", form.Tx_Hz02.Text)
         End Using
     End Sub
