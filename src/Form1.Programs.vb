@@ -93,7 +93,6 @@ Partial Public Class Form1
                 Try
                     ' 変更する文字をlistから取り出す
                     Dim a6 As String = "xx不明xx"
-                    Dim a7 As String = ""
                     If DSP1(i, 0) = "pw" Then
                         ' パワー指示
                         If DSP1(i, 1) >= 0 And DSP1(i, 1) <= 100 And DSP1(i, 1) = Int(DSP1(i, 1)) Then
@@ -322,11 +321,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub プログラム再生()
-        Dim s1 As String
         Dim s2 As String
 
-        s1 = Au_music.Text
-        s2 = "MP3\" & s1     ' Targetのフォルダーを参照
+        s2 = "MP3\" & Au_music.Text     ' Targetのフォルダーを参照
         Dim MCIcommand As String
 
         MCIcommand = "open """ & s2 & """ alias " & aliasName
@@ -354,9 +351,7 @@ Partial Public Class Form1
             If ix = -1 Then
             Else
                 '   選択された物を表示(Program_Name)に
-                Dim s3 As String
-                s3 = Program_List.Text
-                Program_Name.Text = s3
+                Program_Name.Text = Program_List.Text
 
                 'プログラムをファイルから表示呼び出し変換する
                 ファイル内データ表示()

@@ -219,17 +219,13 @@ Partial Public Class Form1
     Private Sub AddTextHex2(ByVal ivalue As Integer)
         ' SerialPort1_DataReceived に使用する受信データ用サブルーチン
         Dim byteGet As Byte = CType(ivalue, Byte)  '受信データを吸出し、数値変換
-        Dim newData As String                      '受信データ表示文字列用
 
-        Dim bitset4 As Byte() '4
-        Dim messadata4 As String
         Dim RxData2_1 As Byte
         Dim RxData2_2 As Byte
         Dim RxData2_3 As Byte
 
         Dim data1 As Byte
         Dim data2 As Integer
-        Dim data3 As Integer
 
         Dim RxData3_1 As Integer
         Dim RxData3_2 As Integer
@@ -274,17 +270,6 @@ Partial Public Class Form1
                 Henkan2_in.Text = (byteGet) '10=>2
                 Henkan10_2()                 '4_0 10進数を二進数に変換
                 TxData11_2.Text = Henkan2_out.Text
-
-                messadata4 = Henkan2_out.Text
-                ReDim bitset4(7)
-                bitset4(0) = messadata4.Substring(7, 1)
-                bitset4(1) = messadata4.Substring(6, 1)
-                bitset4(2) = messadata4.Substring(5, 1)
-                bitset4(3) = messadata4.Substring(4, 1)
-                bitset4(4) = messadata4.Substring(3, 1)
-                bitset4(5) = messadata4.Substring(2, 1)
-                bitset4(6) = messadata4.Substring(1, 1)
-                bitset4(7) = messadata4.Substring(0, 1)
 
             ElseIf F_Rx1.Text = 2 Then   'データ2受信
                 F_Rx2.Text = 3
@@ -342,18 +327,6 @@ Partial Public Class Form1
         Dim sdata3 As Byte 'byte 2進数変換用
         Dim sdata4 As String
         Dim send As Byte()
-        Dim sendData As Byte()
-        Dim Wsdata1 As Byte
-        Dim Wsdata2 As Integer
-        Dim Wsdata3 As Byte
-        Dim SendNo As Integer
-
-        Dim tp1 As Byte
-        Dim tp2 As Byte
-        Dim tp3 As Byte
-        Dim tp4 As Byte
-        Dim tp5 As Byte
-        Dim tpc As Integer
 
         ' The port is closed here, not in Bt_COM_Click, which only sets F_Tx1 to 0. This branch
         ' repeats on every tick until F_Tx1 is set back to 1; the image changes only on the tick
@@ -380,7 +353,6 @@ Partial Public Class Form1
             If SerialPort1.IsOpen = True Then
                 sdata1 = Lb_PowA.Text '2
                 sdata2 = Lb_PowB.Text '2
-                Wsdata1 = 0
                 Dim bitset As Byte() '4
                 ReDim bitset(7)
                 bitset(0) = bit4_5.Text 'フォワード←→リバース
@@ -408,7 +380,6 @@ Partial Public Class Form1
                 bit4_3.Text = 0
                 '====================================================
 
-                SendNo = 0
                 SerialPort1.Parity = IO.Ports.Parity.None               'パリティセット
 
                 ' Each frame is four bytes: header 250, Lb_PowA, Lb_PowB and the flag byte. Both
@@ -419,9 +390,7 @@ Partial Public Class Form1
                 send(2) = sdata2
                 send(3) = sdata3
 
-                sendData = send
-                tpc = 0
-                SerialPort1.Write(sendData, SendNo, sendData.Length)
+                SerialPort1.Write(send, 0, send.Length)
             End If
         End If
 
@@ -436,7 +405,7 @@ Partial Public Class Form1
         suji = Henkan2_in.Text
         ' The binary string is read back into an Integer as decimal digits and then turned into
         ' text again: 5 becomes "101", then 101, then "00000101". Input up to 255 keeps it to 8
-        ' digits, which the Substring(7, 1) in AddTextHex2 needs.
+        ' digits.
         suji = System.Convert.ToString(suji, 2)
         moziretu = suji
         moziretu = moziretu.PadLeft(8, "0")
@@ -594,7 +563,6 @@ Partial Public Class Form1
     Private Sub Program_List_MouseClick(sender As Object, e As MouseEventArgs) Handles Program_List.MouseClick
         'プログラムファイル一覧クリック時
         Dim listNo As Integer
-        Dim command As String
 
         ' File selection is refused while program control is running.
         If AutoStartF.Text = 1 Then
@@ -606,8 +574,7 @@ Partial Public Class Form1
         If listNo = -1 Then
             Exit Sub
         End If
-        command = Program_List.Text
-        Program_Name.Text = command
+        Program_Name.Text = Program_List.Text
 
         ファイル内データ表示()
 
