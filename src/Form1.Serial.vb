@@ -141,16 +141,16 @@ Partial Public Class Form1
                 ' This handler runs on a serial-port thread, so each byte is passed to the UI
                 ' thread with BeginInvoke before AddTextHex2 touches the labels. The calls run in
                 ' order, and none waits for the UI thread, which waits for this handler in Close.
-                BeginInvoke(ivalue, message(i))   '- Invokeメソッドを使用して、バイト数だけAddTextHex2を呼ぶ。
+                BeginInvoke(ivalue, message(i))   '- BeginInvokeメソッドを使用して、バイト数だけAddTextHex2を呼ぶ。
             Next
         Catch ex As Exception
-            Dim a As New MyDelegate2(AddressOf TXeroor)
+            Dim a As New MyDelegate2(AddressOf RxError)
             Me.BeginInvoke(a)
         End Try
 
     End Sub
 
-    Sub TXeroor()
+    Sub RxError()
     End Sub
 
 
@@ -211,7 +211,7 @@ Partial Public Class Form1
 
 
     Delegate Sub MyDelegate(ByVal ivalue As Integer)   'ビットの値  '受信データ用デリゲート
-    Delegate Sub MyDelegate2()               '送信時エラー
+    Delegate Sub MyDelegate2()               '受信時エラー
     ''' <summary>
     ''' Handles one received byte. RxData11 chooses the path: 0 means plain summing of bytes,
     ''' anything else means the 253-headed frame state machine.
@@ -235,20 +235,20 @@ Partial Public Class Form1
         If RxData11.Text = 0 Then 'データ待機（最初も均等）　20120718
             '全てのデータパターン待機
 
-            data1 = Lb_PWM_C.Text '1
-            data2 = Lb_PWM_a.Text '10
+            data1 = Lb_PWM_C.Text
+            data2 = Lb_PWM_a.Text
 
             If data1 = 9 Then '============================================================================
-                data2 = data2 + byteGet '3
+                data2 = data2 + byteGet
                 Tx_Hz02.Text = data2
                 '##########################################################################################
                 Lb_PWM_C.Text = 0
                 Lb_PWM_a.Text = 0
                 '###########################################################################################
             Else '=====================================================================================
-                data2 = data2 + byteGet '2
+                data2 = data2 + byteGet
                 Lb_PWM_a.Text = data2
-                data1 = data1 + 1 '3
+                data1 = data1 + 1
                 Lb_PWM_C.Text = data1
                 '=================================================================================
             End If
@@ -257,7 +257,7 @@ Partial Public Class Form1
             ' F_Rx2 holds the state left by the previous byte and is copied here so each byte is
             ' judged by it. The states run 0 (wait for 253), 1, 2, 3 and then back to 0.
             F_Rx1.Text = F_Rx2.Text
-            If F_Rx1.Text = 0 Then '3 はじめのデータ
+            If F_Rx1.Text = 0 Then 'はじめのデータ
                 If byteGet = 253 Then
                     F_Rx2.Text = 1
                 End If
@@ -268,7 +268,7 @@ Partial Public Class Form1
                 ' down the unframed path.
                 RxData11.Text = byteGet              'データバイト数
                 Henkan2_in.Text = (byteGet) '10=>2
-                Henkan10_2()                 '4_0 10進数を二進数に変換
+                Henkan10_2()                 '10進数を二進数に変換
                 TxData11_2.Text = Henkan2_out.Text
 
             ElseIf F_Rx1.Text = 2 Then   'データ2受信
@@ -322,8 +322,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Tx_T1_Tick(sender As Object, e As EventArgs) Handles Tx_T1.Tick
-        Dim sdata1 As Byte '2
-        Dim sdata2 As Byte '2 
+        Dim sdata1 As Byte
+        Dim sdata2 As Byte
         Dim sdata3 As Byte 'byte 2進数変換用
         Dim sdata4 As String
         Dim send As Byte()
@@ -351,9 +351,9 @@ Partial Public Class Form1
 
         If F_Tx1.Text = 1 Then
             If SerialPort1.IsOpen = True Then
-                sdata1 = Lb_PowA.Text '2
-                sdata2 = Lb_PowB.Text '2
-                Dim bitset As Byte() '4
+                sdata1 = Lb_PowA.Text
+                sdata2 = Lb_PowB.Text
+                Dim bitset As Byte()
                 ReDim bitset(7)
                 bitset(0) = bit4_5.Text 'フォワード←→リバース
                 bitset(1) = bit4_1.Text
@@ -369,7 +369,7 @@ Partial Public Class Form1
                 ' Bits are joined most significant first, so bit4_5 lands in bit 0 and bit4_4 in
                 ' bit 4. With only those two set the string is "00010001" and the byte is 17.
                 ' Every bit label must hold 0 or 1 for the base-2 parse to succeed.
-                sdata3 = Convert.ToUInt32(sdata4, 2) '4
+                sdata3 = Convert.ToUInt32(sdata4, 2)
 
                 ' The command bit and bits 0–3 are cleared after each frame, so a key press sets
                 ' the command bit in one frame only. Direction (bit4_5) and bits 6–7 are kept.
