@@ -74,11 +74,11 @@ Partial Public Class Form1
     Private Sub Com_T1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Com_T1.Tick
         ' Holds up to 31 port names, indices 0 to 30.
         Dim ListA(30) As String
-        Dim i, New_Count, Count As Integer
+        Dim i, Last_Count, Count As Integer
 
-        Count = 0 : New_Count = 0
+        Count = 0 : Last_Count = 0
         ' Lb_com1 carries the port count from the previous tick; Form1_Load starts it at 0.
-        New_Count = CInt(Lb_com1.Text)
+        Last_Count = CInt(Lb_com1.Text)
         For Each strA As String In My.Computer.Ports.SerialPortNames
             Lb_com2.Text = strA
             ListA(Count) = Lb_com2.Text
@@ -87,7 +87,7 @@ Partial Public Class Form1
         Lb_com1.Text = Count
         ' Only the port count is compared with the last tick, so the list is rebuilt only when the
         ' number of ports changes, not when one port replaces another.
-        If (New_Count = Count) Then Return
+        If (Last_Count = Count) Then Return
         If (Count = 0) Then
             ListBox1.Items.Clear()
         Else

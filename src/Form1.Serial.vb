@@ -1,8 +1,4 @@
-Imports System.Drawing.Imaging
-Imports System.IO.Ports
 Imports System.IO
-Imports System.Runtime.InteropServices
-Imports System.Text
 
 
 Partial Public Class Form1
@@ -130,7 +126,7 @@ Partial Public Class Form1
 
     Private Sub SerialPort1_DataReceived(sender As Object, e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         'データ受信時に呼び出されるsub
-        Dim ivalue As New MyDelegate(AddressOf AddTextHex2)
+        Dim addByte As New MyDelegate(AddressOf AddTextHex2)
         Dim datalength As Integer
         datalength = SerialPort1.BytesToRead 'データ長セット
         ' With no bytes waiting this is an empty array and the loop does nothing.
@@ -141,7 +137,7 @@ Partial Public Class Form1
                 ' This handler runs on a serial-port thread, so each byte is passed to the UI
                 ' thread with BeginInvoke before AddTextHex2 touches the labels. The calls run in
                 ' order, and none waits for the UI thread, which waits for this handler in Close.
-                BeginInvoke(ivalue, message(i))   '- BeginInvokeメソッドを使用して、バイト数だけAddTextHex2を呼ぶ。
+                BeginInvoke(addByte, message(i))   '- BeginInvokeメソッドを使用して、バイト数だけAddTextHex2を呼ぶ。
             Next
         Catch ex As Exception
             Dim a As New MyDelegate2(AddressOf RxError)
@@ -506,11 +502,6 @@ Partial Public Class Form1
         If SerialPort1.IsOpen = True Then
             ' Whatever key was pressed, including one that raised the message, an open port gets
             ' the command bit for the next frame.
-            Rbit11_2.Text = 1
-            bit4_4.Text = 1
-        End If
-
-        If SerialPort1.IsOpen = True Then
             Rbit11_2.Text = 1
             bit4_4.Text = 1
         End If

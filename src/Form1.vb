@@ -1,4 +1,3 @@
-Imports System.IO.Ports
 Imports System.Runtime.InteropServices
 Imports System.Text
 
